@@ -1,0 +1,34 @@
+' Drives the real Form1 as the program shows it: fills its boxes, clicks its button and closes
+' each MessageBox from a timer that ticks inside the dialog's modal loop.
+Public Class Form1Tests
+
+    Private Shared Function Click(destino As String, texto As String) As List(Of String)
+        Dim captions As New List(Of String)
+        Using form As New _1_PDF_WF_Simples.Form1(), timer As New Timer() With {.Interval = 100}
+            form.Show()
+            form.Controls("txtDestino").Text = destino
+            form.Controls("txtTexto").Text = texto
+            AddHandler timer.Tick, Sub()
+                                       For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
+                                           captions.Add(dialog.Text)
+                                           dialog.Close()
+                                       Next
+                                   End Sub
+            timer.Start()
+            CType(form.Controls("btnGerarPDF"), Button).PerformClick()
+        End Using
+        Return captions
+    End Function
+
+    <Fact>
+    Public Sub ClickRefusesMissingTextOrDestinationFile()
+        Dim destino = Path.GetTempFileName()
+        Assert.Equal({"Alerta"}, Click(destino, ""))
+        Assert.Equal(0, New FileInfo(destino).Length)
+        Assert.Equal({"Alerta"}, Click("", "Texto"))
+        File.Delete(destino)
+        Assert.Equal({"Alerta"}, Click(destino, "Texto"))
+        Assert.False(File.Exists(destino))
+    End Sub
+
+End Class
