@@ -31,4 +31,14 @@ Public Class Form1Tests
         Assert.False(File.Exists(destino))
     End Sub
 
+    <Fact>
+    Public Sub ProgramStartsAndKeepsItsWindowOpen()
+        Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "1PDFWFSimples.exe")
+        Using program = Process.Start("mono", """" & exe & """")
+            Threading.Thread.Sleep(3000)
+            Assert.False(program.HasExited)
+            program.Kill()
+        End Using
+    End Sub
+
 End Class
