@@ -32,6 +32,7 @@ Public Class Form1
                     xgr.DrawEllipse(linha, 3 * page.Width.Point / 10, 3 * page.Height.Point / 10, 2 * page.Width.Point / 5, 2 * page.Height.Point / 5)
 
                     ' desenha string
+                    Fonts.GlobalFontSettings.FallbackFontResolver = New Snippets.Font.FailsafeFontResolver()
                     Dim fnt As New XFont("Verdana", 15, XFontStyleEx.Bold)
                     xgr.DrawString(txtTexto.Text, fnt, XBrushes.Black, New XRect(0, 0, page.Width.Point, page.Height.Point), XStringFormats.TopLeft)
 

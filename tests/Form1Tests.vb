@@ -21,6 +21,21 @@ Public Class Form1Tests
     End Function
 
     <Fact>
+    Public Sub ClickWritesOnePagePdfDrawnInRedWithTheText()
+        Dim destino = Path.GetTempFileName()
+        Dim captions = Click(destino, "Texto do teste")
+        Assert.Equal("Alerta", captions(0))
+        Using doc = PdfReader.Open(destino, PdfDocumentOpenMode.Import)
+            Assert.Equal(1, doc.PageCount)
+            Dim page = doc.Pages(0)
+            Dim content = Text.Encoding.ASCII.GetString(page.Contents.CreateSingleContent().Stream.UnfilteredValue)
+            Assert.Contains("1 0 0 RG", content)
+            Assert.NotEmpty(page.Resources.Elements.GetDictionary("/Font").Elements)
+        End Using
+        File.Delete(destino)
+    End Sub
+
+    <Fact>
     Public Sub ClickRefusesMissingTextOrDestinationFile()
         Dim destino = Path.GetTempFileName()
         Assert.Equal({"Alerta"}, Click(destino, ""))
@@ -29,6 +44,16 @@ Public Class Form1Tests
         File.Delete(destino)
         Assert.Equal({"Alerta"}, Click(destino, "Texto"))
         Assert.False(File.Exists(destino))
+    End Sub
+
+    <Fact>
+    Public Sub ClickReportsErrorWhenDestinationCannotBeWritten()
+        Dim destino = Path.GetTempFileName()
+        Using held As New FileStream(destino, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            Assert.Equal({"Erro"}, Click(destino, "Texto"))
+            Assert.Equal(0, held.Length)
+        End Using
+        File.Delete(destino)
     End Sub
 
     <Fact>
