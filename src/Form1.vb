@@ -13,9 +13,8 @@ Public Class Form1
         Try
             ' Text made only of spaces still counts as filled.
             If String.IsNullOrEmpty(txtTexto.Text) = False And String.IsNullOrEmpty(txtDestino.Text) = False Then
-                ' Only an existing file passes, so a new file name or a directory is rejected and
-                ' Save always overwrites a file that is already there.
-                If File.Exists(txtDestino.Text) Then
+                ' The destination's folder must exist; Save creates the file or overwrites it.
+                If Directory.Exists(Path.GetDirectoryName(Path.GetFullPath(txtDestino.Text))) Then
                     Dim doc As PdfDocument = New PdfDocument()
                     Dim page As PdfPage = doc.AddPage()
 

@@ -22,7 +22,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ClickWritesOnePagePdfDrawnInRedWithTheText()
-        Dim destino = Path.GetTempFileName()
+        Dim destino = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".pdf")
         Dim captions = Click(destino, "Texto do teste")
         Assert.Equal("Alerta", captions(0))
         Using doc = PdfReader.Open(destino, PdfDocumentOpenMode.Import)
@@ -36,12 +36,13 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ClickRefusesMissingTextOrDestinationFile()
+    Public Sub ClickRefusesMissingTextDestinationOrFolder()
         Dim destino = Path.GetTempFileName()
         Assert.Equal({"Alerta"}, Click(destino, ""))
         Assert.Equal(0, New FileInfo(destino).Length)
         Assert.Equal({"Alerta"}, Click("", "Texto"))
         File.Delete(destino)
+        destino = Path.Combine(destino, "novo.pdf")
         Assert.Equal({"Alerta"}, Click(destino, "Texto"))
         Assert.False(File.Exists(destino))
     End Sub
