@@ -19,9 +19,8 @@ Public Class Form1
                     Dim page As PdfPage = doc.AddPage()
 
                     Dim xgr As XGraphics = XGraphics.FromPdfPage(page)
-                    ' With three arguments this is red. The same pen draws both diagonals and the
-                    ' ellipse.
-                    Dim linha As New XPen(XColor.FromArgb(&HFF, 0, 0))
+                    ' The same pen draws both diagonals and the ellipse.
+                    Dim linha As New XPen(XColors.Red)
 
                     ' linhas diagonais
                     xgr.DrawLine(linha, New XPoint(0, 0), New XPoint(page.Width.Point, page.Height.Point))
